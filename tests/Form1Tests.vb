@@ -1,5 +1,3 @@
-Imports System.Threading
-
 ' Shows the real Form1 on the display and reads what its buttons draw back from the screen.
 Public Class Form1Tests
     Implements IDisposable
