@@ -4,6 +4,9 @@ Public Class Form1Tests
     Private ReadOnly form As New Form1
 
     Public Sub New()
+        form.Depth.Text = "10"
+        form.Wheight1.Text = "2"
+        form.Wheight2.Text = "1.5"
         form.Show()
         Pump(300)
     End Sub
@@ -18,12 +21,6 @@ Public Class Form1Tests
             Application.DoEvents()
             Thread.Sleep(10)
         Loop
-    End Sub
-
-    Private Sub Fill(depth As String, height1 As String, height2 As String)
-        form.Depth.Text = depth
-        form.Wheight1.Text = height1
-        form.Wheight2.Text = height2
     End Sub
 
     ' One flag a pixel of PictureBox1 as it stands on the screen: True where it is blue.
@@ -48,7 +45,6 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub WaveCharacteristicsShowsLengthsPeriodsAndSurface()
-        Fill("10", "2", "1.5")
         form.Button1.PerformClick()
         Assert.Equal({"98.116", "9.906", "84.971", "8.579"},
                      {form.length1.Text, form.Period1.Text, form.length2.Text, form.Period2.Text})
@@ -59,7 +55,6 @@ Public Class Form1Tests
     Public Sub WaveDisplayClearsAndDrawsTheNextFrameAfterHalfASecond()
         ' The program's message loop gives Await this context; Button2's loop runs on it.
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-        Fill("10", "2", "1.5")
         form.Button2.PerformClick()
         Dim first = BluePixels()
         Pump(800)
@@ -71,7 +66,6 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ResetRestoresDefaultsAndBlanksDepthAndHeights()
-        Fill("10", "2", "1.5")
         form.Xdis.Text = "8"
         form.Thetaa.Text = "40"
         form.Lee.Text = "1500"
@@ -89,7 +83,6 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub EachWaveLineTypeDrawsMoreThanTheOutlineAndGridTheMost()
-        Fill("10", "2", "1.5")
         Dim counts As New Dictionary(Of String, Integer)
         For Each type In {"0", "1", "2", "3"}
             form.Wtype.Text = type
