@@ -17,6 +17,7 @@ Public Class Form1
     Dim Dummy As Double
     Dim ratio As Double = 10
     Dim time As Double
+    Dim animation As Integer
     Dim retZ As Double
     Dim SinTheta, CosTheta As Double
     Dim SinPhi, CosPhi As Double
@@ -30,23 +31,30 @@ Public Class Form1
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' CreateGraphics draws straight onto the control and nothing is kept, so a repaint of
         ' PictureBox1 erases the picture.
+        If g IsNot Nothing Then g.Dispose()
         g = PictureBox1.CreateGraphics
         Dim wdx, wdy, Le, Ls As Integer
         Dim Theta, Phi, WaveType, WDepth, H1, Angle1 As Double
         Dim H2, Angle2 As Double
-        ' Integer.Parse and Double.Parse throw FormatException on blank or non-numeric text.
-        wdx = Integer.Parse(Xdis.Text)  '儲存格寬
-        wdy = Integer.Parse(Ydis.Text)  '儲存格高
-        Le = Integer.Parse(Lee.Text)  '視點距離
-        Ls = Integer.Parse(Lss.Text)  '透視距離   
-        Theta = Double.Parse(Thetaa.Text) '決定視點方向
-        Phi = Double.Parse(Phii.Text) '決定視點方向
-        WaveType = Double.Parse(Wtype.Text) '波面類型
-        WDepth = Double.Parse(Depth.Text) '水深
-        H1 = Double.Parse(Wheight1.Text) '波形高
-        Angle1 = Double.Parse(Incident1.Text)    '入射角
-        H2 = Double.Parse(Wheight2.Text) '波形高
-        Angle2 = Double.Parse(Incident2.Text)    '入射角
+        ' Integer.Parse and Double.Parse throw FormatException on blank or non-numeric text, which
+        ' is reported instead of drawing.
+        Try
+            wdx = Integer.Parse(Xdis.Text)  '儲存格寬
+            wdy = Integer.Parse(Ydis.Text)  '儲存格高
+            Le = Integer.Parse(Lee.Text)  '視點距離
+            Ls = Integer.Parse(Lss.Text)  '透視距離   
+            Theta = Double.Parse(Thetaa.Text) '決定視點方向
+            Phi = Double.Parse(Phii.Text) '決定視點方向
+            WaveType = Double.Parse(Wtype.Text) '波面類型
+            WDepth = Double.Parse(Depth.Text) '水深
+            H1 = Double.Parse(Wheight1.Text) '波形高
+            Angle1 = Double.Parse(Incident1.Text)    '入射角
+            H2 = Double.Parse(Wheight2.Text) '波形高
+            Angle2 = Double.Parse(Incident2.Text)    '入射角
+        Catch ex As FormatException
+            MessageBox.Show("輸入條件須填入數值")
+            Exit Sub
+        End Try
         ' L, C and T are copied out after each Soliton call because the same tu is reused for the
         ' second wave.
         Dim tu As New Wave
@@ -160,9 +168,9 @@ Public Class Form1
             y2 = syy(1, j + 1)
             g.DrawLine(pen, x1, y1, x2, y2) '左牆
         Next
-        ' Both arrays are reset every frame. The tests below index them by projected screen x, so
-        ' their length must exceed every x2. That length is itmx*itmy + 1, which is 9907 for the
-        ' default 636x391 box at spacing 5. A negative x2 throws.
+        ' Both arrays are reset every frame. The tests below index them by projected screen x and
+        ' keep the highest and lowest y drawn there. Their length is itmx*itmy + 1, which is 9907
+        ' for the default 636x391 box at spacing 5. A line whose x2 falls outside them is drawn.
         For i = 0 To itmx * itmy
             MinY(i) = 0
             MaxY(i) = PictureBox1.Height
@@ -177,9 +185,11 @@ Public Class Form1
                     y1 = syy(i, j)
                     x2 = sxx(i, j + 1)
                     y2 = syy(i, j + 1)
-                    If (y2 < MaxY(x2)) Or (y2 > MinY(x2)) Then
-                        MaxY(i) = y2
-                        MinY(i) = y2
+                    If x2 < 0 OrElse x2 > UBound(MaxY) Then
+                        g.DrawLine(pen, x1, y1, x2, y2)
+                    ElseIf (y2 < MaxY(x2)) Or (y2 > MinY(x2)) Then
+                        MaxY(x2) = Math.Min(MaxY(x2), y2)
+                        MinY(x2) = Math.Max(MinY(x2), y2)
                         g.DrawLine(pen, x1, y1, x2, y2)
                     End If
                 Next
@@ -192,9 +202,11 @@ Public Class Form1
                     y1 = syy(i, j)
                     x2 = sxx(i + 1, j)
                     y2 = syy(i + 1, j)
-                    If (y2 < MaxY(x2)) Or (y2 > MinY(x2)) Then
-                        MaxY(j) = y2
-                        MinY(j) = y2
+                    If x2 < 0 OrElse x2 > UBound(MaxY) Then
+                        g.DrawLine(pen, x1, y1, x2, y2)
+                    ElseIf (y2 < MaxY(x2)) Or (y2 > MinY(x2)) Then
+                        MaxY(x2) = Math.Min(MaxY(x2), y2)
+                        MinY(x2) = Math.Max(MinY(x2), y2)
                         g.DrawLine(pen, x1, y1, x2, y2)
                     End If
                 Next
@@ -207,12 +219,19 @@ Public Class Form1
                     y1 = syy(i, j)
                     x2 = sxx(i, j + 1)
                     y2 = syy(i, j + 1)
-                    If (y2 < MaxY(x2)) Or (y2 > MinY(x2)) Then
-                        MaxY(i) = y2
-                        MinY(i) = y2
+                    If x2 < 0 OrElse x2 > UBound(MaxY) Then
+                        g.DrawLine(pen, x1, y1, x2, y2)
+                    ElseIf (y2 < MaxY(x2)) Or (y2 > MinY(x2)) Then
+                        MaxY(x2) = Math.Min(MaxY(x2), y2)
+                        MinY(x2) = Math.Max(MinY(x2), y2)
                         g.DrawLine(pen, x1, y1, x2, y2)
                     End If
                 Next
+            Next
+            ' The grid lines get their own horizons, as every end point below was stored above.
+            For i = 0 To itmx * itmy
+                MinY(i) = 0
+                MaxY(i) = PictureBox1.Height
             Next
             For j = 1 To itmy
                 For i = 1 To itmx - 1
@@ -220,9 +239,11 @@ Public Class Form1
                     y1 = syy(i, j)
                     x2 = sxx(i + 1, j)
                     y2 = syy(i + 1, j)
-                    If (y2 < MaxY(x2)) Or (y2 > MinY(x2)) Then
-                        MaxY(j) = y2
-                        MinY(j) = y2
+                    If x2 < 0 OrElse x2 > UBound(MaxY) Then
+                        g.DrawLine(pen, x1, y1, x2, y2)
+                    ElseIf (y2 < MaxY(x2)) Or (y2 > MinY(x2)) Then
+                        MaxY(x2) = Math.Min(MaxY(x2), y2)
+                        MinY(x2) = Math.Max(MinY(x2), y2)
                         g.DrawLine(pen, x1, y1, x2, y2)
                     End If
                 Next
@@ -253,22 +274,31 @@ Public Class Form1
     End Sub
 
     Private Async Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        ' Each click starts a new loop; the number tells an earlier loop to end.
+        animation += 1
+        Dim loopNumber = animation
+        If g IsNot Nothing Then g.Dispose()
         g = PictureBox1.CreateGraphics
         Dim wdx, wdy, Le, Ls As Integer
         Dim Theta, Phi, WaveType, WDepth, H1, Angle1 As Double
         Dim H2, Angle2 As Double
-        wdx = Integer.Parse(Xdis.Text)  '儲存格寬
-        wdy = Integer.Parse(Ydis.Text)  '儲存格高
-        Le = Integer.Parse(Lee.Text)  '視點距離
-        Ls = Integer.Parse(Lss.Text)  '透視距離   
-        Theta = Double.Parse(Thetaa.Text) '決定視點方向
-        Phi = Double.Parse(Phii.Text) '決定視點方向
-        WaveType = Double.Parse(Wtype.Text) '波面類型
-        WDepth = Double.Parse(Depth.Text) '水深
-        H1 = Double.Parse(Wheight1.Text) '波形高
-        Angle1 = Double.Parse(Incident1.Text)    '入射角
-        H2 = Double.Parse(Wheight2.Text) '波形高
-        Angle2 = Double.Parse(Incident2.Text)    '入射角
+        Try
+            wdx = Integer.Parse(Xdis.Text)  '儲存格寬
+            wdy = Integer.Parse(Ydis.Text)  '儲存格高
+            Le = Integer.Parse(Lee.Text)  '視點距離
+            Ls = Integer.Parse(Lss.Text)  '透視距離   
+            Theta = Double.Parse(Thetaa.Text) '決定視點方向
+            Phi = Double.Parse(Phii.Text) '決定視點方向
+            WaveType = Double.Parse(Wtype.Text) '波面類型
+            WDepth = Double.Parse(Depth.Text) '水深
+            H1 = Double.Parse(Wheight1.Text) '波形高
+            Angle1 = Double.Parse(Incident1.Text)    '入射角
+            H2 = Double.Parse(Wheight2.Text) '波形高
+            Angle2 = Double.Parse(Incident2.Text)    '入射角
+        Catch ex As FormatException
+            MessageBox.Show("輸入條件須填入數值")
+            Exit Sub
+        End Try
         Dim tu As New Wave
         tu.Soliton(H1, WDepth)
         Dim L1, C1, T1 As Double
@@ -374,9 +404,11 @@ Start:
                     y1 = syy(i, j)
                     x2 = sxx(i, j + 1)
                     y2 = syy(i, j + 1)
-                    If (y2 < MaxY(x2)) Or (y2 > MinY(x2)) Then
-                        MaxY(i) = y2
-                        MinY(i) = y2
+                    If x2 < 0 OrElse x2 > UBound(MaxY) Then
+                        g.DrawLine(pen, x1, y1, x2, y2)
+                    ElseIf (y2 < MaxY(x2)) Or (y2 > MinY(x2)) Then
+                        MaxY(x2) = Math.Min(MaxY(x2), y2)
+                        MinY(x2) = Math.Max(MinY(x2), y2)
                         g.DrawLine(pen, x1, y1, x2, y2)
                     End If
                 Next
@@ -389,9 +421,11 @@ Start:
                     y1 = syy(i, j)
                     x2 = sxx(i + 1, j)
                     y2 = syy(i + 1, j)
-                    If (y2 < MaxY(x2)) Or (y2 > MinY(x2)) Then
-                        MaxY(j) = y2
-                        MinY(j) = y2
+                    If x2 < 0 OrElse x2 > UBound(MaxY) Then
+                        g.DrawLine(pen, x1, y1, x2, y2)
+                    ElseIf (y2 < MaxY(x2)) Or (y2 > MinY(x2)) Then
+                        MaxY(x2) = Math.Min(MaxY(x2), y2)
+                        MinY(x2) = Math.Max(MinY(x2), y2)
                         g.DrawLine(pen, x1, y1, x2, y2)
                     End If
                 Next
@@ -404,12 +438,19 @@ Start:
                     y1 = syy(i, j)
                     x2 = sxx(i, j + 1)
                     y2 = syy(i, j + 1)
-                    If (y2 < MaxY(x2)) Or (y2 > MinY(x2)) Then
-                        MaxY(i) = y2
-                        MinY(i) = y2
+                    If x2 < 0 OrElse x2 > UBound(MaxY) Then
+                        g.DrawLine(pen, x1, y1, x2, y2)
+                    ElseIf (y2 < MaxY(x2)) Or (y2 > MinY(x2)) Then
+                        MaxY(x2) = Math.Min(MaxY(x2), y2)
+                        MinY(x2) = Math.Max(MinY(x2), y2)
                         g.DrawLine(pen, x1, y1, x2, y2)
                     End If
                 Next
+            Next
+            ' The grid lines get their own horizons, as every end point below was stored above.
+            For i = 0 To itmx * itmy
+                MinY(i) = 0
+                MaxY(i) = PictureBox1.Height
             Next
             For j = 1 To itmy
                 For i = 1 To itmx - 1
@@ -417,9 +458,11 @@ Start:
                     y1 = syy(i, j)
                     x2 = sxx(i + 1, j)
                     y2 = syy(i + 1, j)
-                    If (y2 < MaxY(x2)) Or (y2 > MinY(x2)) Then
-                        MaxY(j) = y2
-                        MinY(j) = y2
+                    If x2 < 0 OrElse x2 > UBound(MaxY) Then
+                        g.DrawLine(pen, x1, y1, x2, y2)
+                    ElseIf (y2 < MaxY(x2)) Or (y2 > MinY(x2)) Then
+                        MaxY(x2) = Math.Min(MaxY(x2), y2)
+                        MinY(x2) = Math.Max(MinY(x2), y2)
                         g.DrawLine(pen, x1, y1, x2, y2)
                     End If
                 Next
@@ -429,6 +472,7 @@ Start:
         ' Awaiting returns control to the UI thread, so the form stays responsive while each frame
         ' is shown for 500 ms.
         Await Task.Delay(500)
+        If loopNumber <> animation OrElse IsDisposed Then Exit Sub
 
         ' 清除畫面
         g.Clear(SystemColors.Control)
@@ -440,7 +484,7 @@ Start:
         If Math.Abs(time - 5 * T1) < 0.2 Then
             time = 0
         End If
-        ' Nothing in this method ends the loop.
+        ' The loop ends only when Button2 is clicked again or the form is closed.
         GoTo Start
     End Sub
 

@@ -9,7 +9,7 @@ Public Class Wave
         Dim g As Double = 9.81
         ep = H / d
         Me.C = (1 + 0.5 * ep - 0.15 * ep * ep) * Math.Sqrt(g * d)
-        Me.L = 3.8 * d * Math.Sqrt(H * d / 3)
+        Me.L = 3.8 * d * Math.Sqrt(d / (3 * H))
         ' Period divides by sqrt(g*d), not by C.
         Me.T = Me.L / Math.Sqrt(g * d)
     End Sub

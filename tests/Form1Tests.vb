@@ -39,6 +39,22 @@ Public Class Form1Tests
         End Using
     End Function
 
+    ' Clicks the button and closes the message box that it shows; False when none is shown.
+    Private Function ClickClosingMessage(button As Button) As Boolean
+        Dim shown = False
+        Using closer As New Windows.Forms.Timer With {.Interval = 200}
+            AddHandler closer.Tick, Sub()
+                                        For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f IsNot form).ToList()
+                                            shown = True
+                                            box.Close()
+                                        Next
+                                    End Sub
+            closer.Start()
+            button.PerformClick()
+        End Using
+        Return shown
+    End Function
+
     Private Function BlueCount() As Integer
         Return BluePixels().Count(Function(p) p)
     End Function
@@ -46,8 +62,13 @@ Public Class Form1Tests
     <Fact>
     Public Sub WaveCharacteristicsShowsLengthsPeriodsAndSurface()
         form.Button1.PerformClick()
-        Assert.Equal({"98.116", "9.906", "84.971", "8.579"},
+        Assert.Equal({"49.058", "4.953", "56.647", "5.719"},
                      {form.length1.Text, form.Period1.Text, form.length2.Text, form.Period2.Text})
+        Assert.True(BlueCount() > 1000)
+        ' From this side part of the surface projects left of the picture, to a negative screen x.
+        form.Thetaa.Text = "135"
+        form.PictureBox1.Refresh()
+        form.Button1.PerformClick()
         Assert.True(BlueCount() > 1000)
     End Sub
 
@@ -55,6 +76,8 @@ Public Class Form1Tests
     Public Sub WaveDisplayClearsAndDrawsTheNextFrameAfterHalfASecond()
         ' The program's message loop gives Await this context; Button2's loop runs on it.
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        ' As in Button1's test, part of the surface projects to a negative screen x.
+        form.Thetaa.Text = "135"
         form.Button2.PerformClick()
         Dim first = BluePixels()
         Pump(800)
@@ -62,6 +85,10 @@ Public Class Form1Tests
         Assert.True(first.Count(Function(p) p) > 1000)
         Assert.True(second.Count(Function(p) p) > 1000)
         Assert.True(Enumerable.Range(0, first.Length).Any(Function(k) first(k) AndAlso Not second(k)))
+        ' A second click starts over in place of the first loop, so the same next frame follows.
+        form.Button2.PerformClick()
+        Pump(800)
+        Assert.Equal(second, BluePixels())
     End Sub
 
     <Fact>
@@ -78,7 +105,11 @@ Public Class Form1Tests
                      {form.Xdis.Text, form.Ydis.Text, form.Thetaa.Text, form.Phii.Text, form.Lee.Text,
                       form.Lss.Text, form.Incident1.Text, form.Incident2.Text, form.Wtype.Text})
         Assert.Equal({"", "", ""}, {form.Depth.Text.Trim(), form.Wheight1.Text.Trim(), form.Wheight2.Text.Trim()})
-        Assert.Throws(Of FormatException)(Sub() form.Button1.PerformClick())
+        ' Drawing again from the blanked depth shows a message and draws nothing.
+        For Each button In {form.Button1, form.Button2}
+            Assert.True(ClickClosingMessage(button))
+            Assert.Equal(0, BlueCount())
+        Next
     End Sub
 
     <Fact>

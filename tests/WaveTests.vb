@@ -4,8 +4,8 @@ Public Class WaveTests
         Dim w As New Wave
         w.Soliton(2, 10)
         Assert.Equal(10.836, w.C, 3)
-        Assert.Equal(98.116, w.L, 3)
-        Assert.Equal(9.906, w.T, 3)
+        Assert.Equal(49.058, w.L, 3)
+        Assert.Equal(4.953, w.T, 3)
     End Sub
 
     <Fact>
