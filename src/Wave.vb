@@ -14,14 +14,14 @@ Public Class Wave
         Me.T = Me.L / Math.Sqrt(g * d)
     End Sub
     Public Sub GetZ(C As Double, H As Double, d As Double, x As Integer, y As Integer, omega As Double, time As Double)
-        Dim ep, Ksi, ts, g As Double
+        Dim ep, Ksi, sech, sech2 As Double
         ep = H / d
         Dim Temp As Double = x * Math.Cos(omega) + y * Math.Sin(omega)
         ' Adding C*time moves the crest toward negative Temp, against the omega direction.
         Ksi = Math.Cosh(Math.Sqrt(3 * H / 4 / (d * d * d)) * (1 - (5 / 8) * ep) * (Temp + C * time))
-        ts = 1 / Ksi
-        g = ts * ts
-        ' g holds sech squared, so retZ equals H at the crest.
-        retZ = g * (1 - (3 / 4) * ep * (1 - g)) * H
+        sech = 1 / Ksi
+        sech2 = sech * sech
+        ' sech2 is 1 at the crest, so retZ equals H there.
+        retZ = sech2 * (1 - (3 / 4) * ep * (1 - sech2)) * H
     End Sub
 End Class
